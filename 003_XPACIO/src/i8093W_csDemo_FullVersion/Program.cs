@@ -1,5 +1,6 @@
 using System;
 using System.Windows.Forms;
+using i8093W_vbDemo_FullVersion;
 
 namespace i8093W_csDemo_FullVersion
 {
