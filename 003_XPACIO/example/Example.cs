@@ -19,7 +19,7 @@ namespace i8093W_Example
             ActiveState state = 0;
 
             Console.WriteLine("Library version: " + i8093W.GetLibraryVersion());
-            Console.WriteLine("Library date: " + i8093W.GetLibraryDate().TrimEnd('\0'));
+            Console.WriteLine("Library date: " + i8093W.GetLibraryDate());
             Console.WriteLine("Firmware version: " + i8093W.GetFirmwareVersion(slot));
             Console.WriteLine("Initial: " + i8093W.Initial(slot));
             Console.WriteLine("SetMode Quadrant: " + i8093W.SetMode(slot, channel, Mode.Quadrant));

@@ -71,7 +71,7 @@ public class i8093WTests
         Assert.Equal("100", i8093W.GetLibraryVersion());
         Assert.Equal("258", i8093W.GetFirmwareVersion(3));
         Assert.Equal("-1", i8093W.GetFirmwareVersion(8));
-        Assert.Matches(@"^[A-Z][a-z]{2} [ \d]\d \d{4}\0", i8093W.GetLibraryDate());
+        Assert.Matches(@"^[A-Z][a-z]{2} [ \d]\d \d{4}$", i8093W.GetLibraryDate());
     }
 
     [Fact]

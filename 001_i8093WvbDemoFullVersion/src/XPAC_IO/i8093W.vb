@@ -81,12 +81,12 @@ Namespace XPAC_IO
             LANNOTRA_i8093W._GetLibDate(Libdate_byte)
 
             Dim Encoding_ As Encoding = Encoding.ASCII
-            ' ASCII gives one char per byte, so all 64 bytes are decoded and the string is always
-            ' 64 chars, padding included.
+            ' ASCII gives one char per byte, so all 64 bytes are decoded; the zero padding after
+            ' the date is trimmed off.
             Dim Libdate_char(Encoding_.GetCharCount(Libdate_byte, 0, Libdate_byte.Length) - 1) As Char
             Encoding_.GetChars(Libdate_byte, 0, Libdate_byte.Length, Libdate_char, 0)
 
-            Return New String(Libdate_char)
+            Return New String(Libdate_char).TrimEnd(ChrW(0))
         End Function
 
         ''' <summary>

@@ -58,11 +58,11 @@ Namespace XPAC_IO
 
             LANNOTRA_i8093W._GetLibDate(byData)
             Dim enc As Encoding = Encoding.ASCII
-            ' ASCII decoding gives one char per byte, so the result is always 64 characters long
-            ' and keeps any zero bytes after the date; bytes above 127 become '?'.
+            ' ASCII decoding gives one char per byte, and the zero bytes after the date are trimmed
+            ' off; bytes above 127 become '?'.
             Dim charData(enc.GetCharCount(byData, 0, byData.Length) - 1) As Char
             enc.GetChars(byData, 0, byData.Length, charData, 0)
-            Return New String(charData)
+            Return New String(charData).TrimEnd(ChrW(0))
         End Function
 
 

@@ -89,9 +89,8 @@ namespace XPAC_IO
             byte[] libdate = new byte[64];
             LANNOTRA_i8093W._GetLibDate(libdate);
             System.Text.Encoding enc = System.Text.Encoding.ASCII;
-            // GetCharCount over the whole buffer counts all 64 bytes, so any unused bytes after
-            // the native text stay in the returned string.
-            return new String(enc.GetChars(libdate, 0, enc.GetCharCount(libdate,0,(libdate.Length))));
+            // The unused bytes after the native text are zero, so they are trimmed off.
+            return new String(enc.GetChars(libdate, 0, enc.GetCharCount(libdate,0,(libdate.Length)))).TrimEnd('\0');
         }
 
         public static int SetMode(int slot, int channel, _i8093W.Mode mode)
