@@ -111,10 +111,10 @@ Namespace XPAC_IO
             Return LANNOTRA_i8093W._SetXOR(slot, channel, activeState)
         End Function
 
-        Public Shared Function GetActiveState(ByVal slot As Integer, ByVal channel As Integer, ByRef activeStae As ActiveState) As Integer
+        Public Shared Function GetActiveState(ByVal slot As Integer, ByVal channel As Integer, ByRef activeState As ActiveState) As Integer
             Dim temp As Integer = 0
             Dim ret As Integer = LANNOTRA_i8093W._GetXOR(slot, channel, temp)
-            activeStae = temp
+            activeState = temp
             Return ret
         End Function
 

@@ -96,7 +96,7 @@ Namespace XPAC_IO
 
         End Function
 
-        Public Shared Function GetActiveState(ByVal slot As Integer, ByVal channel As Integer, ByRef activeStae As _i8093W.ActiveState) As Integer
+        Public Shared Function GetActiveState(ByVal slot As Integer, ByVal channel As Integer, ByRef activeState As _i8093W.ActiveState) As Integer
 
             Dim status As Integer
             Dim [XOR] As Integer
@@ -106,7 +106,7 @@ Namespace XPAC_IO
             [XOR] = 0
 
             status = LANNOTRA_i8093W._GetXOR(slot, channel, [XOR])
-            activeStae = CType([XOR], _i8093W.ActiveState)
+            activeState = CType([XOR], _i8093W.ActiveState)
 
             Return status
 

@@ -115,12 +115,12 @@ namespace XPAC_IO
             return LANNOTRA_i8093W._SetXOR(slot, channel, (int)activeState);
         }
 
-        public static int GetActiveState(int slot, int channel, ref _i8093W.ActiveState activeStae)
+        public static int GetActiveState(int slot, int channel, ref _i8093W.ActiveState activeState)
         {
             int temp = 0;
             int rev = LANNOTRA_i8093W._GetXOR(slot, channel, ref temp);
             // As with GetMode, an unexpected native value is cast through unchanged.
-            activeStae = (_i8093W.ActiveState)temp;
+            activeState = (_i8093W.ActiveState)temp;
 
             return rev;
         }
