@@ -40,14 +40,14 @@ Namespace XPAC_IO
         Public Shared Function GetFirmwareVersion(ByVal slot As Integer) As String
 
             ' The firmware version is shown in decimal, unlike the library version.
-            Return (LANNOTRA_i8093W._GetFirmwareVersion(slot)).ToString()
+            Return LANNOTRA_i8093W._GetFirmwareVersion(slot).ToString()
 
         End Function
 
         Public Shared Function GetLibraryVersion() As String
 
             ' The library version is shown as hex without a prefix: 261 (&H105) gives "105".
-            Return (LANNOTRA_i8093W._GetLibVersion()).ToString("X")
+            Return LANNOTRA_i8093W._GetLibVersion().ToString("X")
 
         End Function
 

@@ -90,7 +90,7 @@ namespace XPAC_IO
             LANNOTRA_i8093W._GetLibDate(libdate);
             System.Text.Encoding enc = System.Text.Encoding.ASCII;
             // The unused bytes after the native text are zero, so they are trimmed off.
-            return new String(enc.GetChars(libdate, 0, enc.GetCharCount(libdate,0,(libdate.Length)))).TrimEnd('\0');
+            return new String(enc.GetChars(libdate, 0, enc.GetCharCount(libdate, 0, libdate.Length))).TrimEnd('\0');
         }
 
         public static int SetMode(int slot, int channel, _i8093W.Mode mode)
@@ -125,7 +125,7 @@ namespace XPAC_IO
             return rev;
         }
 
-        //For compatiable old command
+        // For compatibility with the old numeric commands
         public static int SetMode(int slot, int channel, int mode)
         {
             return LANNOTRA_i8093W._SetMode(slot, channel, mode);
