@@ -101,11 +101,11 @@ namespace XPAC_IO
         public static int GetMode(int slot, int channel, ref _i8093W.Mode mode)
         {
             int temp = 0;
-            int rev = LANNOTRA_i8093W._GetMode(slot, channel, ref temp);
+            int ret = LANNOTRA_i8093W._GetMode(slot, channel, ref temp);
             // The cast does no range check, so a value outside 1 to 3 comes back as an unnamed
             // Mode value.
             mode = (_i8093W.Mode)temp;
-            return rev;
+            return ret;
         }
 
         public static int SetActiveState(int slot, int channel, _i8093W.ActiveState activeState)
@@ -118,11 +118,11 @@ namespace XPAC_IO
         public static int GetActiveState(int slot, int channel, ref _i8093W.ActiveState activeState)
         {
             int temp = 0;
-            int rev = LANNOTRA_i8093W._GetXOR(slot, channel, ref temp);
+            int ret = LANNOTRA_i8093W._GetXOR(slot, channel, ref temp);
             // As with GetMode, an unexpected native value is cast through unchanged.
             activeState = (_i8093W.ActiveState)temp;
 
-            return rev;
+            return ret;
         }
 
         // For compatibility with the old numeric commands
